@@ -7,7 +7,6 @@ mkdir -p "$root/.run"
 dotnet build "$root/src/App.vbproj" -nologo -v quiet
 db=$root/src/App_Data/HouseKeeping.db
 [ -f "$db" ] || sqlite3 "$db" < "$root/src/App_Data/HouseKeeping.sql"
-export MONO_IOMAP=all
 fastcgi-mono-server4 /applications=/:"$root/src" /socket=tcp:127.0.0.1:9000 &
 fcgi=$!
 nginx -p "$root" -c "$root/nginx.conf" -e stderr &

@@ -1,5 +1,3 @@
-Imports System.Configuration
-
 ' The product's logo, licence type and footer note that the master writes into the page, read
 ' from Web.config's appSettings.
 Public Class AssemblyInfo

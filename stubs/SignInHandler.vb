@@ -1,8 +1,6 @@
 ' STAND-IN for the product's sign-in, which is not part of this program. It puts the six session
 ' values that the House Keeping pages read into the session, taken as they come from the form or
 ' query string, and checks no password. Web.config maps it at /SignIn.axd.
-Imports System.Web
-Imports System.Web.SessionState
 
 Public Class SignInHandler
     Implements IHttpHandler, IRequiresSessionState

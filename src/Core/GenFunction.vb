@@ -1,7 +1,3 @@
-Imports System.Configuration
-Imports System.IO
-Imports System.Web
-
 Namespace Cylaza.Mediware.CAS.Core
     Public Class GenFunction
         ' Appends a dated entry to the log file that Web.config's "LogFile" setting names.
@@ -18,7 +14,7 @@ Namespace Cylaza.Mediware.CAS.Core
             Dim context As HttpContext = HttpContext.Current
             If Len(context.Session("UserCode")) <= 0 Then
                 context.Response.Redirect(ConfigurationManager.AppSettings("SignInUrl") & "?ReturnUrl=" & HttpUtility.UrlEncode(context.Request.RawUrl), False)
-                CType(context.Handler, System.Web.UI.Page).Visible = False
+                CType(context.Handler, Page).Visible = False
             End If
         End Sub
     End Class

@@ -1,4 +1,3 @@
-Imports System.Configuration
 Imports Mono.Data.Sqlite
 
 Namespace Cylaza.Mediware.CAS.Domain

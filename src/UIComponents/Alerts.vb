@@ -1,5 +1,3 @@
-Imports System.Web.UI
-
 Namespace ASP
     ' The alerts user control: carries its module and ping interval to the page's script.
     Public Class uicomponents_alerts_ascx

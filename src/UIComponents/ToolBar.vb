@@ -1,5 +1,4 @@
 Imports Cylaza.Mediware.CAS.Core
-Imports System.Web.UI
 
 Namespace ASP
     ' The toolbar user control: one link for each button.
