@@ -270,13 +270,14 @@ Partial Class HK_HouseKeepingHome
 
             If group > 0 Then
                 sbFinal.AppendLine("</article>")
+                sbFinal.AppendLine("</div>")
             End If
 
             ' An empty menu table shows the no-rights message instead of the built HTML.
             If dtnew.Rows.Count > 0 Then
                 menuContainer.InnerHtml = sbFinal.ToString
             Else
-                menuContainer.InnerHtml = "<div style='margin-top:10px;padding-left:10px;font-size:12px;'>There is no menu available for you. You have no rights !<div>"
+                menuContainer.InnerHtml = "<div style='margin-top:10px;padding-left:10px;font-size:12px;'>There is no menu available for you. You have no rights !</div>"
             End If
             ToolBar1.ToolButtonList = menulist
 

@@ -275,8 +275,7 @@ Public Class hk_housekeepinghome_master
         Me.cmbLocations = __ctrl
         __ctrl.ApplyStyleSheetSkin(Me.Page)
         __ctrl.ID = "cmbLocations"
-        CType(__ctrl, IAttributeAccessor).SetAttribute("style", "width:13% !important")
-        CType(__ctrl, IAttributeAccessor).SetAttribute("syle", "max-width: 114px;")
+        CType(__ctrl, IAttributeAccessor).SetAttribute("style", "width:13% !important;max-width: 114px;")
         CType(__ctrl, IAttributeAccessor).SetAttribute("name", "cmbLocations")
         __ctrl.CssClass = "bedshift_popup_txt2"
         Return __ctrl
