@@ -18,9 +18,9 @@ Partial Class HK_HouseKeepingHome
         Dim Url As String = ""
         Try
 
-            dtnew = bll.GetUserMenuData(CType(Session("HoCode"), String), CType(Session("UserCode"), String), CType(Session("UserName"), String), "HK", "E", "TM")
+            dtnew = bll.GetUserMenuData(Session("HoCode"), Session("UserCode"), Session("UserName"), "HK", "E", "TM")
             Dim RadiobilSettings As New Cylaza.Mediware.CAS.Core.RadiologyParameterDTO
-            RadiobilSettings = New RadiologyBLL().GetRadiologyParaMeterSettings(CType(Session("HoCode"), String), CType(Session("OutletCode"), String))
+            RadiobilSettings = New RadiologyBLL().GetRadiologyParaMeterSettings(Session("HoCode"), Session("OutletCode"))
             ' With no rows, DivTopMenu keeps whatever markup it already had.
             If dtnew.Rows.Count > 0 Then
 
@@ -64,7 +64,7 @@ Partial Class HK_HouseKeepingHome
     Private Sub LoadOutLets()
         Dim bll As New HouseKeepingBLL
         Dim dt As New DataTable
-        dt = bll.GetHKoutlets("HK", CStr(Session("HoCode")))
+        dt = bll.GetHKoutlets("HK", Session("HoCode"))
         DdlOutLet.Items.Clear()
         DdlOutLet.DataSource = dt
         DdlOutLet.DataTextField = "OUC_DESC"
@@ -192,7 +192,7 @@ Partial Class HK_HouseKeepingHome
         Dim menulist As New List(Of ToolBarButton)
         Try
 
-            dtnew = bll.GetUserMenuData(CType(Session("HoCode"), String), CType(Session("UserCode"), String), CType(Session("UserName"), String), "HK", "E", "MM")
+            dtnew = bll.GetUserMenuData(Session("HoCode"), Session("UserCode"), Session("UserName"), "HK", "E", "MM")
             Dim group As Integer
             If dtnew.Rows.Count > 0 Then
                 sbFinal.AppendLine("<div class='MenuToolDiv'>")
@@ -228,7 +228,7 @@ Partial Class HK_HouseKeepingHome
                 ' The "[DutyRegister]" placeholder is replaced with the bill history base URL plus
                 ' the duty register report page.
                 If Url = "[DutyRegister]" Then
-                    BillUrl = pabll.GetBillHistoryUrl(CType(Session("HoCode"), String))
+                    BillUrl = pabll.GetBillHistoryUrl(Session("HoCode"))
                     Url = Url.Replace("[DutyRegister]", BillUrl & "/HouseKeepingReportForms.aspx?RepName=DRR&Pfrom=HKpage")
                     dr("MenuUrl") = Url
                     MenuClass = "MenuClass"
@@ -297,7 +297,7 @@ Partial Class HK_HouseKeepingHome
         End If
         ' The key is built from a timestamp and a random number so that several scripts in one
         ' request are not dropped as duplicate registrations.
-        ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), Date.Now.ToString("yyyyMMddHHmmss") & CStr(Rnd(1500)), Script, True)
+        ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), Date.Now.ToString("yyyyMMddHHmmss") & Rnd(1500), Script, True)
     End Sub
 
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
