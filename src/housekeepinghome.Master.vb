@@ -13,13 +13,13 @@ Partial Class HK_HouseKeepingHome
 
     Private Sub LoadTopMenu()
         Dim bll As New MenuBLL
-        Dim dtnew As New DataTable
+        Dim dtnew As DataTable
         Dim sbFinal As New StringBuilder
         Dim Url As String = ""
         Try
 
             dtnew = bll.GetUserMenuData(Session("HoCode"), Session("UserCode"), Session("UserName"), "HK", "E", "TM")
-            Dim RadiobilSettings As New Cylaza.Mediware.CAS.Core.RadiologyParameterDTO
+            Dim RadiobilSettings As Cylaza.Mediware.CAS.Core.RadiologyParameterDTO
             RadiobilSettings = New RadiologyBLL().GetRadiologyParaMeterSettings(Session("HoCode"), Session("OutletCode"))
             ' With no rows, DivTopMenu keeps whatever markup it already had.
             If dtnew.Rows.Count > 0 Then
@@ -56,14 +56,13 @@ Partial Class HK_HouseKeepingHome
     End Sub
 
     Public Function rr() As String
-        Dim str As String = "Success"
-        Return str
+        Return "Success"
     End Function
 
 
     Private Sub LoadOutLets()
         Dim bll As New HouseKeepingBLL
-        Dim dt As New DataTable
+        Dim dt As DataTable
         dt = bll.GetHKoutlets("HK", Session("HoCode"))
         DdlOutLet.Items.Clear()
         DdlOutLet.DataSource = dt
@@ -139,7 +138,7 @@ Partial Class HK_HouseKeepingHome
         Dim docbll As New DoctorBLL
         Dim docdto As New DoctorDto
         Dim hospbll As New HospitalBLL
-        Dim hospdto As New HospitalDto
+        Dim hospdto As HospitalDto
         Dim multihospbll As New MultiHospitalBLL
         Dim specbll As New SpecialityBLL
         Dim specdto As New SpecialityDto
@@ -185,7 +184,7 @@ Partial Class HK_HouseKeepingHome
     Private Sub LoadMenu()
         Dim bll As New MenuBLL
         Dim pabll As New PAssessmentBLL
-        Dim dtnew As New DataTable
+        Dim dtnew As DataTable
         Dim sbFinal As New StringBuilder
         Dim Url As String = ""
         Dim BillUrl As String = ""
